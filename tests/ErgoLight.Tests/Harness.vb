@@ -1,0 +1,91 @@
+Imports System.IO
+Imports System.Reflection
+Imports System.Threading
+
+' All tests share one screen, one device log and one settings file.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Starts each test from known saved settings with its own device log (the stand-in's
+''' USBLED32_LOG), and closes what the test opened.
+''' </summary>
+Public MustInherit Class FormTest
+    Implements IDisposable
+
+    Protected ReadOnly log As String = Path.GetTempFileName()
+    Private ReadOnly opened As New List(Of Form)
+
+    Protected Sub New()
+        Environment.SetEnvironmentVariable("USBLED32_LOG", log)
+        Dim s = Global.ErgoLight.My.MySettings.Default
+        s.rcalib = 1 : s.gcalib = 1 : s.bcalib = 1
+        s.expo = 1 : s.coloremph = 0 : s.speed = 501 : s.thr = 0
+    End Sub
+
+    ''' <summary>Form1 created and shown as Application.Run shows the main form.</summary>
+    Protected Function Show(Optional f As Form1 = Nothing) As Form1
+        If f Is Nothing Then f = New Form1()
+        opened.Add(f)
+        f.Show()
+        Pump(200)
+        Return f
+    End Function
+
+    ''' <summary>A borderless window of one colour over part of the screen.</summary>
+    Protected Sub Shade(c As Color, bounds As Rectangle)
+        Dim w As New Form With {.FormBorderStyle = FormBorderStyle.None, .StartPosition = FormStartPosition.Manual,
+                                .BackColor = c, .TopMost = True, .ShowInTaskbar = False}
+        opened.Add(w)
+        w.Show()
+        w.Bounds = bounds
+        Pump(300)
+    End Sub
+
+    Protected Shared ReadOnly Screen As Rectangle = System.Windows.Forms.Screen.PrimaryScreen.Bounds
+
+    Protected Sub Shade(c As Color)
+        Shade(c, Screen)
+    End Sub
+
+    ''' <summary>Raises a handler that the form wires to a control's event.</summary>
+    Protected Shared Sub Raise(f As Form1, handler As String)
+        GetType(Form1).GetMethod(handler, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f, {f, EventArgs.Empty})
+    End Sub
+
+    Protected Shared Sub Pump(ms As Integer)
+        WaitFor(Function() False, ms)
+    End Sub
+
+    Protected Shared Function WaitFor(done As Func(Of Boolean), ms As Integer) As Boolean
+        Dim until = DateTime.Now.AddMilliseconds(ms)
+        Do Until done() OrElse DateTime.Now > until
+            Application.DoEvents()
+            Thread.Sleep(10)
+        Loop
+        Return done()
+    End Function
+
+    ''' <summary>What reached the device so far, one "setld R G B" a line.</summary>
+    Protected Function Device() As String()
+        Return File.ReadAllLines(log)
+    End Function
+
+    ''' <summary>Runs the capture ("Avvia", then "Ferma") and returns the lines sent while it ran.</summary>
+    Protected Function Capture(f As Form1, Optional ms As Integer = 1000) As String()
+        Dim before = Device().Length
+        f.bavvia.PerformClick()
+        Pump(ms)
+        f.bavvia.PerformClick()
+        Assert.True(WaitFor(Function() Device().Length > before AndAlso Device().Last() = "setld 0 0 0", 3000))
+        Dim sent = Device()
+        Return sent.Skip(before).Take(sent.Length - before - 1).ToArray()
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For Each w In opened
+            w.Close()
+        Next
+        Pump(100)
+        File.Delete(log)
+    End Sub
+End Class
