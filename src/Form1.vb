@@ -41,7 +41,7 @@ Public Class Form1
         emph.Value = My.Settings.coloremph
         acqspeed.Value = My.Settings.speed
 
-        trackexp.Value = My.Settings.expo * 20
+        trackexp.Value = My.Settings.expo * 25
         trackr.Value = 100 * sr
         trackg.Value = 100 * sg
         trackb.Value = 100 * sb
@@ -147,7 +147,7 @@ Public Class Form1
 
             ' Only every 32nd column and row is sampled. Example: width 1920 with the top half of
             ' 1080 gives 60 columns by 16 rows, 960 samples in all.
-            For x = 1 To (MyBitmap.Width - step_multiplier) Step step_multiplier
+            For x = 0 To (MyBitmap.Width - step_multiplier) Step step_multiplier
 
                 For y = lowbound To (upbound - step_multiplier) Step step_multiplier
                     rr += MyBitmap.GetPixel(x, y).R
@@ -169,7 +169,7 @@ Public Class Form1
             End If
 
 
-            If set_leds(rr, bb, gg) Then
+            If set_leds(rr, gg, bb) Then
                 status.Text = "Connesso"
             Else
                 status.Text = "Non Connesso"
