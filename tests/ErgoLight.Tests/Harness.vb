@@ -12,6 +12,7 @@ Imports System.Threading
 Public MustInherit Class FormTest
     Implements IDisposable
 
+    Protected Shared ReadOnly Screen As Rectangle = System.Windows.Forms.Screen.PrimaryScreen.Bounds
     Protected ReadOnly log As String = Path.GetTempFileName()
     Private ReadOnly opened As New List(Of Form)
 
@@ -31,25 +32,20 @@ Public MustInherit Class FormTest
         Return f
     End Function
 
-    ''' <summary>A borderless window of one colour over part of the screen.</summary>
-    Protected Sub Shade(c As Color, bounds As Rectangle)
+    ''' <summary>A borderless window of one colour over the screen or a part of it.</summary>
+    Protected Sub Shade(c As Color, Optional bounds As Rectangle? = Nothing)
         Dim w As New Form With {.FormBorderStyle = FormBorderStyle.None, .StartPosition = FormStartPosition.Manual,
                                 .BackColor = c, .TopMost = True, .ShowInTaskbar = False}
         opened.Add(w)
         w.Show()
-        w.Bounds = bounds
+        w.Bounds = If(bounds, Screen)
         Pump(300)
     End Sub
 
-    Protected Shared ReadOnly Screen As Rectangle = System.Windows.Forms.Screen.PrimaryScreen.Bounds
-
-    Protected Sub Shade(c As Color)
-        Shade(c, Screen)
-    End Sub
-
-    ''' <summary>Raises a handler that the form wires to a control's event.</summary>
-    Protected Shared Sub Raise(f As Form1, handler As String)
-        GetType(Form1).GetMethod(handler, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f, {f, EventArgs.Empty})
+    ''' <summary>Moves a slider as the user does: its value, then the Scroll handler the form wires to it.</summary>
+    Protected Shared Sub Slide(f As Form1, bar As TrackBar, value As Integer)
+        bar.Value = value
+        GetType(Form1).GetMethod(bar.Name & "_Scroll", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f, {bar, EventArgs.Empty})
     End Sub
 
     Protected Shared Sub Pump(ms As Integer)
@@ -75,14 +71,21 @@ Public MustInherit Class FormTest
         Dim before = Device().Length
         f.bavvia.PerformClick()
         Pump(ms)
+        Return Halt(f, before)
+    End Function
+
+    ''' <summary>Presses "Ferma": the loop ends with black. Returns the lines sent since line number before.</summary>
+    Protected Function Halt(f As Form1, before As Integer) As String()
         f.bavvia.PerformClick()
-        Assert.True(WaitFor(Function() Device().Length > before AndAlso Device().Last() = "setld 0 0 0", 3000))
+        Dim worker = DirectCast(GetType(Form1).GetField("t", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f), Thread)
+        Assert.True(worker.Join(3000))
+        Assert.Equal("setld 0 0 0", Device().Last())
         Dim sent = Device()
         Return sent.Skip(before).Take(sent.Length - before - 1).ToArray()
     End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        For Each w In opened
+        For Each w In opened.Where(Function(o) Not o.IsDisposed)
             w.Close()
         Next
         Pump(100)
