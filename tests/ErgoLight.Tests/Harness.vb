@@ -6,14 +6,14 @@ Imports System.Threading
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
-''' Starts each test from known saved settings with its own device log (the stand-in's
+''' Starts each test from known settings with its own device log (the stand-in's
 ''' USBLED32_LOG), and closes what the test opened.
 ''' </summary>
 Public MustInherit Class FormTest
     Implements IDisposable
 
     Protected Shared ReadOnly Screen As Rectangle = System.Windows.Forms.Screen.PrimaryScreen.Bounds
-    Protected ReadOnly log As String = Path.GetTempFileName()
+    Private ReadOnly log As String = Path.GetTempFileName()
     Private ReadOnly opened As New List(Of Form)
 
     Protected Sub New()
