@@ -79,8 +79,8 @@ Public MustInherit Class FormTest
         f.bavvia.PerformClick()
         Dim worker = DirectCast(GetType(Form1).GetField("t", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f), Thread)
         Assert.True(worker.Join(3000))
-        Assert.Equal("setld 0 0 0", Device().Last())
         Dim sent = Device()
+        Assert.Equal("setld 0 0 0", sent.Last())
         Return sent.Skip(before).Take(sent.Length - before - 1).ToArray()
     End Function
 
