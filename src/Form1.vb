@@ -170,9 +170,9 @@ Public Class Form1
 
 
             If set_leds(rr, gg, bb) Then
-                status.Text = "Connesso"
+                status.BeginInvoke(Sub() status.Text = "Connesso")
             Else
-                status.Text = "Non Connesso"
+                status.BeginInvoke(Sub() status.Text = "Non Connesso")
             End If
 
             frames += 1
