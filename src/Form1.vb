@@ -131,7 +131,10 @@ Public Class Form1
             Try
                 ScreenGraphics.CopyFromScreen(0, 0, 0, 0, MyBitmap.Size)
             Catch ex As Exception
-                MsgBox(esp.ToString)
+                MsgBox(ex.Message)
+                MyBitmap.Dispose()
+                ScreenGraphics.Dispose()
+                Continue Do
             End Try
 
 
