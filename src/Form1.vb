@@ -241,6 +241,7 @@ Public Class Form1
             bavvia.Text = "Avvia"
             testwb.Enabled = Not run
         Else
+            If t.IsAlive Then t.Join()
             run = True
             ' A Thread cannot be started again once it has ended, so each start needs a new one.
             t = New Thread(AddressOf acquire)
