@@ -40,6 +40,7 @@ Public Class Form1
 
         emph.Value = My.Settings.coloremph
         acqspeed.Value = My.Settings.speed
+        acqspeed_Scroll(acqspeed, EventArgs.Empty)
 
         trackexp.Value = My.Settings.expo * 25
         trackr.Value = 100 * sr
@@ -180,7 +181,7 @@ Public Class Form1
 
             frames += 1
             ' A higher acqspeed means a shorter sleep. With a maximum of 501 and a value of 400,
-            ' the sleep is 101 ms. delay and maxdelay stay 0 until the slider is scrolled.
+            ' the sleep is 101 ms.
             l = maxdelay - delay
             If l > 0 Then
                 Thread.Sleep(l)
