@@ -235,7 +235,7 @@ Public Class Form1
         frames1 = frames
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bavvia.Click
+    Private Sub bavvia_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bavvia.Click
         If run Then
             run = False
             timer_perf.Stop()
@@ -256,7 +256,7 @@ Public Class Form1
     End Sub
 
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles testwb.Click
+    Private Sub testwb_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles testwb.Click
         If timer_aux.Enabled Then
             timer_aux.Stop()
             testwb.Text = "Prova bianco"
