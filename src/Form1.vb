@@ -198,9 +198,9 @@ Public Class Form1
         max = Math.Max(r, g)
         max = Math.Max(max, b)
 
-        r = func(r, max, esp)
-        g = func(g, max, esp)
-        b = func(b, max, esp)
+        r = correct_channel(r, max, esp)
+        g = correct_channel(g, max, esp)
+        b = correct_channel(b, max, esp)
 
         ' These are the Rec. 709 luma weights. The test runs after emphasis, so emphasis can push
         ' a dim colour under blackthr (0..255) and turn it black.
@@ -221,8 +221,8 @@ Public Class Form1
         End Try
     End Function
 
-    ' Color correction algotrithm
-    Private Function func(ByVal x, ByVal m, ByVal exp)
+    ' Color correction algorithm
+    Private Function correct_channel(ByVal x, ByVal m, ByVal exp)
         ' The emphasised term reduces to x * (x/m)^exp, because the 255s cancel. emph (0..100)
         ' blends it with the plain x. Example: emph 100, x 128, m 255, exp 2 gives about 32. A
         ' channel equal to m is never changed, and emph 0 returns x as it is.
