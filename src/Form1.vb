@@ -14,14 +14,14 @@ Public Class Form1
     Private esp As Double = 1.0
     Private blackthr As Integer = 0
     
-    Private delay As Integer = 0
-    Private maxdelay As Integer = 0
+    Private speed As Integer = 0
+    Private maxspeed As Integer = 0
 
     Private lowbound As Integer
     Private upbound As Integer
     
     Private frames As Integer = 0
-    Private frames1 As Integer = 0
+    Private lastframes As Integer = 0
     Private run As Boolean = False
     Private t As Thread
 
@@ -119,7 +119,7 @@ Public Class Form1
 
     Private Sub acquire()
 
-        Dim l As Integer
+        Dim sleeptime As Integer
 
 
         Do While run
@@ -182,9 +182,9 @@ Public Class Form1
             frames += 1
             ' A higher acqspeed means a shorter sleep. With a maximum of 501 and a value of 400,
             ' the sleep is 101 ms.
-            l = maxdelay - delay
-            If l > 0 Then
-                Thread.Sleep(l)
+            sleeptime = maxspeed - speed
+            If sleeptime > 0 Then
+                Thread.Sleep(sleeptime)
             End If
 
         Loop
@@ -231,8 +231,8 @@ Public Class Form1
 
     Private Sub timer_perf_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles timer_perf.Tick
         ' timer_perf ticks every 1000 ms, so the frame difference is the rate per second.
-        Label6.Text = (frames - frames1).ToString + " FPS"
-        frames1 = frames
+        Label6.Text = (frames - lastframes).ToString + " FPS"
+        lastframes = frames
     End Sub
 
     Private Sub bavvia_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bavvia.Click
@@ -316,8 +316,8 @@ Public Class Form1
     End Sub
 
     Private Sub acqspeed_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles acqspeed.Scroll
-        delay = acqspeed.Value
-        maxdelay = acqspeed.Maximum
+        speed = acqspeed.Value
+        maxspeed = acqspeed.Maximum
 
     End Sub
 End Class
