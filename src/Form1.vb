@@ -123,12 +123,8 @@ Public Class Form1
 
 
         Do While run
-            Dim MyBitmap As Bitmap
-            Dim ScreenGraphics As Graphics = Nothing
-
-            MyBitmap = New Bitmap(System.Windows.Forms.Screen.PrimaryScreen.Bounds.Width, System.Windows.Forms.Screen.PrimaryScreen.Bounds.Height)
-
-            ScreenGraphics = Graphics.FromImage(MyBitmap)
+            Dim MyBitmap As New Bitmap(System.Windows.Forms.Screen.PrimaryScreen.Bounds.Width, System.Windows.Forms.Screen.PrimaryScreen.Bounds.Height)
+            Dim ScreenGraphics As Graphics = Graphics.FromImage(MyBitmap)
             Try
                 ScreenGraphics.CopyFromScreen(0, 0, 0, 0, MyBitmap.Size)
             Catch ex As Exception
@@ -139,10 +135,6 @@ Public Class Form1
             End Try
 
 
-            Dim x As Integer = 0
-            Dim y As Integer = 0
-
-
             Dim step_multiplier As Integer = 32
             Dim rr As Integer = 0
             Dim gg As Integer = 0
@@ -151,9 +143,9 @@ Public Class Form1
 
             ' Only every 32nd column and row is sampled. Example: width 1920 with the top half of
             ' 1080 gives 60 columns by 16 rows, 960 samples in all.
-            For x = 0 To (MyBitmap.Width - step_multiplier) Step step_multiplier
+            For x As Integer = 0 To (MyBitmap.Width - step_multiplier) Step step_multiplier
 
-                For y = lowbound To (upbound - step_multiplier) Step step_multiplier
+                For y As Integer = lowbound To (upbound - step_multiplier) Step step_multiplier
                     rr += MyBitmap.GetPixel(x, y).R
                     gg += MyBitmap.GetPixel(x, y).G
                     bb += MyBitmap.GetPixel(x, y).B
