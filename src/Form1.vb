@@ -218,7 +218,7 @@ Public Class Form1
         ' The emphasised term reduces to x * (x/m)^exp, because the 255s cancel. emph (0..100)
         ' blends it with the plain x. Example: emph 100, x 128, m 255, exp 2 gives about 32. A
         ' channel equal to m is never changed, and emph 0 returns x as it is.
-        Return (emph.Value / 100) * (((255 * ((x / m) ^ exp)) * x) / (255)) + ((100 - emph.Value) / 100) * x
+        Return (emph.Value / 100) * (255 * (x / m) ^ exp * x / 255) + ((100 - emph.Value) / 100) * x
     End Function
 
     Private Sub timer_perf_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles timer_perf.Tick
@@ -299,7 +299,7 @@ Public Class Form1
     Private Sub trackexp_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles trackexp.Scroll
 
         ' This maps 0..100 to an exponent of 0..4. A value of 25 gives 1.0.
-        esp = 4 * trackexp.Value / (trackexp.Maximum)
+        esp = 4 * trackexp.Value / trackexp.Maximum
     End Sub
 
     Private Sub tblack_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tblack.Scroll
