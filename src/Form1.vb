@@ -26,7 +26,7 @@ Public Class Form1
     Private t As Thread
 
 
-    Private Declare Function setld Lib "usbled32.dll" (ByVal a As Integer, ByVal b As Integer, ByVal c As Integer) As Integer
+    Private Declare Function setld Lib "usbled32.dll" (ByVal r As Integer, ByVal g As Integer, ByVal b As Integer) As Integer
     Private Declare Function opendevice Lib "usbled32.dll" () As Integer
     Private Declare Function closedevice Lib "usbled32.dll" () As Integer
 
