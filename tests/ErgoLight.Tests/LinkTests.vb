@@ -14,8 +14,8 @@ Public Class LinkTests
         Directory.CreateDirectory(Path.GetDirectoryName(script))
         File.WriteAllText(script, "#!/bin/sh" & vbLf & "echo ""$0"" > '" & opened & "'" & vbLf)
         Process.Start("chmod", "+x " & script).WaitForExit()
-        Dim path0 = Environment.GetEnvironmentVariable("PATH")
-        Environment.SetEnvironmentVariable("PATH", dir & ":" & path0)
+        Dim savedPath = Environment.GetEnvironmentVariable("PATH")
+        Environment.SetEnvironmentVariable("PATH", dir & ":" & savedPath)
         Try
             Dim f = Show()
             Try
@@ -27,7 +27,7 @@ Public Class LinkTests
             Assert.True(WaitFor(Function() File.Exists(opened), 3000))
             Assert.EndsWith("author-site.example", File.ReadAllText(opened).Trim())
         Finally
-            Environment.SetEnvironmentVariable("PATH", path0)
+            Environment.SetEnvironmentVariable("PATH", savedPath)
             Directory.Delete(dir, True)
         End Try
     End Sub
